@@ -101,8 +101,8 @@ Public Class Form1
             ' On Cancel nothing changes, and boxes loaded earlier keep their values.
             If OpenExe.ShowDialog = Windows.Forms.DialogResult.OK Then
                 pathBox.Text = OpenExe.FileName
-                ' The boxes and Apply are enabled before the read. They stay enabled even if the
-                ' read below throws.
+                ' The boxes and Apply are enabled before the read. The Catch disables them again if
+                ' the read below throws, so Apply never writes to a file that was not read.
                 TextBox1.Enabled = True
                 TextBox2.Enabled = True
                 TextBox3.Enabled = True
@@ -129,40 +129,51 @@ Public Class Form1
                     ' Throws EndOfStreamException if the file ends before offset + 4. The Catch
                     ' below reports it.
                     speed1 = exeReader.ReadSingle
-                    ' The Single becomes text using the current culture, which also sets the
-                    ' decimal separator.
-                    TextBox1.Text = speed1
+                    ' The Single becomes text with a period as the decimal separator, whatever the
+                    ' culture, as the input filter and Apply expect.
+                    TextBox1.Text = speed1.ToString(Globalization.CultureInfo.InvariantCulture)
                     pos2 = exeStream.Seek(521823, SeekOrigin.Begin)
                     speed2 = exeReader.ReadSingle
-                    TextBox2.Text = speed2
+                    TextBox2.Text = speed2.ToString(Globalization.CultureInfo.InvariantCulture)
                     pos3 = exeStream.Seek(521832, SeekOrigin.Begin)
                     speed3 = exeReader.ReadSingle
-                    TextBox3.Text = speed3
+                    TextBox3.Text = speed3.ToString(Globalization.CultureInfo.InvariantCulture)
                     pos4 = exeStream.Seek(521841, SeekOrigin.Begin)
                     speed4 = exeReader.ReadSingle
-                    TextBox4.Text = speed4
+                    TextBox4.Text = speed4.ToString(Globalization.CultureInfo.InvariantCulture)
                     pos5 = exeStream.Seek(521850, SeekOrigin.Begin)
                     speed5 = exeReader.ReadSingle
-                    TextBox5.Text = speed5
+                    TextBox5.Text = speed5.ToString(Globalization.CultureInfo.InvariantCulture)
                     pos6 = exeStream.Seek(521859, SeekOrigin.Begin)
                     speed6 = exeReader.ReadSingle
-                    TextBox6.Text = speed6
+                    TextBox6.Text = speed6.ToString(Globalization.CultureInfo.InvariantCulture)
                     pos7 = exeStream.Seek(521868, SeekOrigin.Begin)
                     speed7 = exeReader.ReadSingle
-                    TextBox7.Text = speed7
+                    TextBox7.Text = speed7.ToString(Globalization.CultureInfo.InvariantCulture)
                     pos8 = exeStream.Seek(521877, SeekOrigin.Begin)
                     speed8 = exeReader.ReadSingle
-                    TextBox8.Text = speed8
+                    TextBox8.Text = speed8.ToString(Globalization.CultureInfo.InvariantCulture)
                     pos9 = exeStream.Seek(521886, SeekOrigin.Begin)
                     speed9 = exeReader.ReadSingle
-                    TextBox9.Text = speed9
+                    TextBox9.Text = speed9.ToString(Globalization.CultureInfo.InvariantCulture)
                     pos10 = exeStream.Seek(521895, SeekOrigin.Begin)
                     speed10 = exeReader.ReadSingle
-                    TextBox10.Text = speed10
+                    TextBox10.Text = speed10.ToString(Globalization.CultureInfo.InvariantCulture)
                 End Using
             End Using
         Catch ex As Exception
             MsgBox(ex.Message)
+            TextBox1.Enabled = False
+            TextBox2.Enabled = False
+            TextBox3.Enabled = False
+            TextBox4.Enabled = False
+            TextBox5.Enabled = False
+            TextBox6.Enabled = False
+            TextBox7.Enabled = False
+            TextBox8.Enabled = False
+            TextBox9.Enabled = False
+            TextBox10.Enabled = False
+            Button2.Enabled = False
         End Try
     End Sub
 
@@ -171,20 +182,20 @@ Public Class Form1
     ''' </summary>
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Try
-            ' The String-to-Single conversion is implicit and culture-dependent. Empty or
-            ' non-numeric text throws InvalidCastException.
-            WriteSpeed1(TextBox1.Text)
-            WriteSpeed2(TextBox2.Text)
-            WriteSpeed3(TextBox3.Text)
-            WriteSpeed4(TextBox4.Text)
-            WriteSpeed5(TextBox5.Text)
-            WriteSpeed6(TextBox6.Text)
-            WriteSpeed7(TextBox7.Text)
-            WriteSpeed8(TextBox8.Text)
-            WriteSpeed9(TextBox9.Text)
+            ' The text is read with a period as the decimal separator, whatever the culture.
+            ' Empty or non-numeric text throws FormatException.
+            WriteSpeed1(Single.Parse(TextBox1.Text, Globalization.CultureInfo.InvariantCulture))
+            WriteSpeed2(Single.Parse(TextBox2.Text, Globalization.CultureInfo.InvariantCulture))
+            WriteSpeed3(Single.Parse(TextBox3.Text, Globalization.CultureInfo.InvariantCulture))
+            WriteSpeed4(Single.Parse(TextBox4.Text, Globalization.CultureInfo.InvariantCulture))
+            WriteSpeed5(Single.Parse(TextBox5.Text, Globalization.CultureInfo.InvariantCulture))
+            WriteSpeed6(Single.Parse(TextBox6.Text, Globalization.CultureInfo.InvariantCulture))
+            WriteSpeed7(Single.Parse(TextBox7.Text, Globalization.CultureInfo.InvariantCulture))
+            WriteSpeed8(Single.Parse(TextBox8.Text, Globalization.CultureInfo.InvariantCulture))
+            WriteSpeed9(Single.Parse(TextBox9.Text, Globalization.CultureInfo.InvariantCulture))
             ' A failure stops the remaining writes. Values already written stay in the file, so an
             ' error can leave it partly updated.
-            WriteSpeed10(TextBox10.Text)
+            WriteSpeed10(Single.Parse(TextBox10.Text, Globalization.CultureInfo.InvariantCulture))
             MsgBox("all speed has been updated")
         Catch ex As Exception
             MsgBox(ex.Message)

@@ -9,7 +9,15 @@ Public Class FormTests
 
     Private ReadOnly exe As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".exe")
 
+    Private ReadOnly culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+
+    ''' <summary>The jobs run under a culture whose decimal separator is a comma.</summary>
+    Public Sub New()
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
+        Threading.Thread.CurrentThread.CurrentCulture = culture
         File.Delete(exe)
     End Sub
 
@@ -87,7 +95,7 @@ Public Class FormTests
             Assert.Equal(exe, form.pathBox.Text)
             For k = 0 To 9
                 Assert.True(Boxes(form)(k).Enabled)
-                Assert.Equal(k + 1.5F, CSng(Boxes(form)(k).Text))
+                Assert.Equal((k + 1) & ".5", Boxes(form)(k).Text)
             Next
             Assert.True(form.Button2.Enabled)
         End Using
@@ -102,6 +110,7 @@ Public Class FormTests
             Assert.Equal(2, shown.Count)
             Assert.Contains("end of the stream", shown(1))
             Assert.Equal("", form.TextBox1.Text)
+            Assert.False(Boxes(form).Any(Function(box) box.Enabled) OrElse form.Button2.Enabled)
         End Using
     End Sub
 
@@ -112,12 +121,12 @@ Public Class FormTests
             form.Show()
             Search(form)
             For k = 0 To 9
-                Boxes(form)(k).Text = CStr(k * 10 + 3)
+                Boxes(form)(k).Text = k * 10 + 3 & ".5"
             Next
             Dim shown = Answering(form, Sub() form.Button2.PerformClick())
             Assert.Equal({"all speed has been updated"}, shown)
             For k = 0 To 9
-                Assert.Equal(CSng(k * 10 + 3), ReadPreset(k))
+                Assert.Equal(k * 10 + 3.5F, ReadPreset(k))
             Next
             Assert.Equal(530000, New FileInfo(exe).Length)
         End Using
@@ -134,7 +143,7 @@ Public Class FormTests
             Next
             form.TextBox5.Text = ""
             Dim shown = Answering(form, Sub() form.Button2.PerformClick())
-            Assert.Contains("Single", Assert.Single(shown))
+            Assert.Equal({"Input string was not in a correct format."}, shown)
             Assert.Equal(50.0F, ReadPreset(3))
             Assert.Equal(5.5F, ReadPreset(4))
             Assert.Equal(6.5F, ReadPreset(5))
