@@ -122,41 +122,40 @@ Public Class Form1
             Using exeStream As New FileStream(OpenExe.FileName.ToString, FileMode.Open)
                 Using exeReader As New BinaryReader(exeStream)
                     Dim speed1, speed2, speed3, speed4, speed5, speed6, speed7, speed8, speed9, speed10 As Single
-                    Dim pos1, pos2, pos3, pos4, pos5, pos6, pos7, pos8, pos9, pos10 As String
                     ' The presets are 9 bytes apart but ReadSingle advances only 4. Each value
                     ' therefore needs its own Seek.
-                    pos1 = exeStream.Seek(521814, SeekOrigin.Begin)
+                    exeStream.Seek(521814, SeekOrigin.Begin)
                     ' Throws EndOfStreamException if the file ends before offset + 4. The Catch
                     ' below reports it.
                     speed1 = exeReader.ReadSingle
                     ' The Single becomes text with a period as the decimal separator, whatever the
                     ' culture, as the input filter and Apply expect.
                     TextBox1.Text = speed1.ToString(Globalization.CultureInfo.InvariantCulture)
-                    pos2 = exeStream.Seek(521823, SeekOrigin.Begin)
+                    exeStream.Seek(521823, SeekOrigin.Begin)
                     speed2 = exeReader.ReadSingle
                     TextBox2.Text = speed2.ToString(Globalization.CultureInfo.InvariantCulture)
-                    pos3 = exeStream.Seek(521832, SeekOrigin.Begin)
+                    exeStream.Seek(521832, SeekOrigin.Begin)
                     speed3 = exeReader.ReadSingle
                     TextBox3.Text = speed3.ToString(Globalization.CultureInfo.InvariantCulture)
-                    pos4 = exeStream.Seek(521841, SeekOrigin.Begin)
+                    exeStream.Seek(521841, SeekOrigin.Begin)
                     speed4 = exeReader.ReadSingle
                     TextBox4.Text = speed4.ToString(Globalization.CultureInfo.InvariantCulture)
-                    pos5 = exeStream.Seek(521850, SeekOrigin.Begin)
+                    exeStream.Seek(521850, SeekOrigin.Begin)
                     speed5 = exeReader.ReadSingle
                     TextBox5.Text = speed5.ToString(Globalization.CultureInfo.InvariantCulture)
-                    pos6 = exeStream.Seek(521859, SeekOrigin.Begin)
+                    exeStream.Seek(521859, SeekOrigin.Begin)
                     speed6 = exeReader.ReadSingle
                     TextBox6.Text = speed6.ToString(Globalization.CultureInfo.InvariantCulture)
-                    pos7 = exeStream.Seek(521868, SeekOrigin.Begin)
+                    exeStream.Seek(521868, SeekOrigin.Begin)
                     speed7 = exeReader.ReadSingle
                     TextBox7.Text = speed7.ToString(Globalization.CultureInfo.InvariantCulture)
-                    pos8 = exeStream.Seek(521877, SeekOrigin.Begin)
+                    exeStream.Seek(521877, SeekOrigin.Begin)
                     speed8 = exeReader.ReadSingle
                     TextBox8.Text = speed8.ToString(Globalization.CultureInfo.InvariantCulture)
-                    pos9 = exeStream.Seek(521886, SeekOrigin.Begin)
+                    exeStream.Seek(521886, SeekOrigin.Begin)
                     speed9 = exeReader.ReadSingle
                     TextBox9.Text = speed9.ToString(Globalization.CultureInfo.InvariantCulture)
-                    pos10 = exeStream.Seek(521895, SeekOrigin.Begin)
+                    exeStream.Seek(521895, SeekOrigin.Begin)
                     speed10 = exeReader.ReadSingle
                     TextBox10.Text = speed10.ToString(Globalization.CultureInfo.InvariantCulture)
                 End Using
