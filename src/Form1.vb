@@ -119,7 +119,7 @@ Public Class Form1
             End If
             ' Reads from the same file that pathBox now shows, which the WriteSpeed methods later
             ' write to.
-            Using exeStream As New FileStream(OpenExe.FileName.ToString, FileMode.Open)
+            Using exeStream As New FileStream(OpenExe.FileName, FileMode.Open)
                 Using exeReader As New BinaryReader(exeStream)
                     Dim speed1, speed2, speed3, speed4, speed5, speed6, speed7, speed8, speed9, speed10 As Single
                     ' The presets are 9 bytes apart but ReadSingle advances only 4. Each value
