@@ -1,8 +1,8 @@
 Imports System.Reflection
 
 ''' <summary>
-''' The jobs, through Form1 as the program joins it. One class, so that the tests run one after
-''' another on the thread that made the forms.
+''' Start, Search, Apply Speed, the input filter and About, through Form1 as the program uses it.
+''' One class, so that the tests run one after another on the thread that made the forms.
 ''' </summary>
 Public Class FormTests
     Implements IDisposable
@@ -11,7 +11,7 @@ Public Class FormTests
 
     Private ReadOnly culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
 
-    ''' <summary>The jobs run under a culture whose decimal separator is a comma.</summary>
+    ''' <summary>The tests run under a culture whose decimal separator is a comma.</summary>
     Public Sub New()
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
     End Sub
@@ -168,7 +168,7 @@ Public Class FormTests
                 Assert.Equal("", form.ErrorProvider1.GetError(box))
                 Assert.True(form.Button2.Enabled)
                 Assert.True(type("."c))
-                Assert.True(type(ChrW(8)))
+                Assert.True(type(ControlChars.Back))
                 Assert.False(type("."c))
                 Assert.False(form.Button2.Enabled)
                 Assert.Equal("1.", box.Text)
